@@ -252,7 +252,7 @@ Partial Class FrmAdjUsb
         '
         'Timer1
         '
-        Me.Timer1.Enabled = True
+        Me.Timer1.Enabled = False
         Me.Timer1.Interval = 200
         '
         'MSComm1

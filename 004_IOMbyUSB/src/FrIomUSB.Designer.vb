@@ -1,6 +1,6 @@
 Option Strict Off
 Option Explicit On
-<global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Friend Class FrIomUSB
+<global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> Partial Friend Class FrIomUSB
 #Region "Windows Form Designer generated code "
 	<System.Diagnostics.DebuggerNonUserCode()> Public Sub New()
 		MyBase.New()
