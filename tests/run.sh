@@ -5,4 +5,4 @@ cd "$(dirname "$0")/.."
 dotnet build USBxRS.slnx
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 cd tests/ADJbyUSB.Tests/bin/Debug/net48
-xvfb-run -a mono "$runner" ADJbyUSB.Tests.dll -noappdomain -parallel none
+xvfb-run -a mono "$runner" ADJbyUSB.Tests.dll ../../../../vsFlexLib.Tests/bin/Debug/net48/vsFlexLib.Tests.dll -noappdomain -parallel none

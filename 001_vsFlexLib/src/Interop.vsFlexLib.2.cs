@@ -77,8 +77,8 @@ namespace vsFlexLib
 	public delegate void _DvsFlexArrayEvents_ValidateEventHandler(short Row, short Col, ref bool Cancel);
 
 	/// <summary>
-	/// IDispatch-only interface, so calls are resolved by DispId at run time. Only AboutBox is
-	/// declared here, and the remaining members are reached through the default _Text member.
+	/// IDispatch-only interface, so calls are resolved by DispId at run time. _Text, DispId 0, is
+	/// the default member.
 	/// </summary>
 	[ComImport]
 	[TypeLibType(TypeLibTypeFlags.FHidden)]
@@ -87,9 +87,105 @@ namespace vsFlexLib
 	[DefaultMember("_Text")]
 	public interface _DvsFlexString
 	{
+		[DispId(3)]
+		string Text { get; set; }
+
+		[DispId(2)]
+		short Version { get; set; }
+
+		[DispId(4)]
+		string Pattern { get; set; }
+
+		[DispId(5)]
+		string Replace { get; set; }
+
+		[DispId(6)]
+		short MatchCount { get; set; }
+
+		[DispId(7)]
+		short MatchIndex { get; set; }
+
+		[DispId(8)]
+		short MatchStart { get; set; }
+
+		[DispId(9)]
+		short MatchLength { get; set; }
+
+		[DispId(10)]
+		string MatchString { get; set; }
+
+		[DispId(11)]
+		short TagCount { get; set; }
+
+		[DispId(12)]
+		short TagIndex { get; set; }
+
+		[DispId(13)]
+		short TagStart { get; set; }
+
+		[DispId(14)]
+		short TagLength { get; set; }
+
+		[DispId(15)]
+		string TagString { get; set; }
+
+		[DispId(16)]
+		StringErrorSettings Error { get; set; }
+
+		[DispId(17)]
+		string Soundex { get; set; }
+
+		[DispId(1)]
+		bool CaseSensitive { get; set; }
+
+		[DispId(0)]
+		string _Text { get; set; }
+
 		[MethodImpl(MethodImplOptions.InternalCall | MethodImplOptions.PreserveSig)]
 		[DispId(-552)]
 		void AboutBox();
+	}
+
+	/// <summary>
+	/// The string control's source dispinterface. It declares no events that .NET code handles.
+	/// </summary>
+	[ComImport]
+	[Guid("CB5103A6-C04E-11CF-91F7-C2863C385E30")]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+	public interface _DvsFlexStringEvents
+	{
+	}
+
+	/// <summary>
+	/// .NET event side of each control's source interface. Events reach .NET code through the Ax
+	/// wrappers' multicasters, so nothing is declared here.
+	/// </summary>
+	[ComVisible(false)]
+	public interface _DvsFlexArrayEvents_Event
+	{
+	}
+
+	[ComVisible(false)]
+	public interface _DvsFlexStringEvents_Event
+	{
+	}
+
+	/// <summary>
+	/// Coclass interfaces: each joins the control's dispatch interface and its event side, and
+	/// creates the class named in CoClass.
+	/// </summary>
+	[ComImport]
+	[Guid("CB5103A2-C04E-11CF-91F7-C2863C385E30")]
+	[CoClass(typeof(vsFlexArrayClass))]
+	public interface vsFlexArray : _DvsFlexArray, _DvsFlexArrayEvents_Event
+	{
+	}
+
+	[ComImport]
+	[Guid("CB5103A5-C04E-11CF-91F7-C2863C385E30")]
+	[CoClass(typeof(vsFlexStringClass))]
+	public interface vsFlexString : _DvsFlexString, _DvsFlexStringEvents_Event
+	{
 	}
 
 	/// <summary>
@@ -385,6 +481,54 @@ namespace vsFlexLib
 	[ClassInterface(ClassInterfaceType.None)]
 	public class vsFlexStringClass : _DvsFlexString, vsFlexString, _DvsFlexStringEvents_Event
 	{
+		[DispId(3)]
+		public virtual extern string Text { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+		[DispId(2)]
+		public virtual extern short Version { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+
+		[DispId(4)]
+		public virtual extern string Pattern { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+		[DispId(5)]
+		public virtual extern string Replace { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+		[DispId(6)]
+		public virtual extern short MatchCount { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+
+		[DispId(7)]
+		public virtual extern short MatchIndex { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+
+		[DispId(8)]
+		public virtual extern short MatchStart { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+
+		[DispId(9)]
+		public virtual extern short MatchLength { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+
+		[DispId(10)]
+		public virtual extern string MatchString { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+		[DispId(11)]
+		public virtual extern short TagCount { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+
+		[DispId(12)]
+		public virtual extern short TagIndex { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+
+		[DispId(13)]
+		public virtual extern short TagStart { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+
+		[DispId(14)]
+		public virtual extern short TagLength { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+
+		[DispId(15)]
+		public virtual extern string TagString { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+		[DispId(16)]
+		public virtual extern StringErrorSettings Error { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+
+		[DispId(17)]
+		public virtual extern string Soundex { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+		[DispId(1)]
+		public virtual extern bool CaseSensitive { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+
+		[DispId(0)]
+		public virtual extern string _Text { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] set; }
+
 		[MethodImpl(MethodImplOptions.InternalCall | MethodImplOptions.PreserveSig)]
 		[DispId(-552)]
 		public virtual extern void AboutBox();

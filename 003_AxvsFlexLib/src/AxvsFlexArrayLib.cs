@@ -213,6 +213,195 @@ namespace AxvsFlexLib
     public delegate void _DvsFlexArrayEvents_ValidateEventHandler(object sender, _DvsFlexArrayEvents_ValidateEvent e);
     #endregion
     
+    [System.Windows.Forms.AxHost.ClsidAttribute("{cb5103a4-c04e-11cf-91f7-c2863c385e30}")]
+    [DesignTimeVisible(true)]
+    public  class AxvsFlexArray : System.Windows.Forms.AxHost
+    {
+        /// <summary>
+        /// Null until AttachInterfaces succeeds; CreateSink joins the multicaster to it.
+        /// </summary>
+        private vsFlexLib._DvsFlexArray ocx;
+        
+        private AxvsFlexArrayEventMulticaster eventMulticaster;
+        
+        private System.Windows.Forms.AxHost.ConnectionPointCookie cookie;
+        
+        public AxvsFlexArray() : 
+                base("cb5103a4-c04e-11cf-91f7-c2863c385e30")
+        {
+        }
+        
+        /// <summary>
+        /// The grid's events. Handlers get this control as sender; the argument objects of the
+        /// by-reference events carry what the handlers write back to the control.
+        /// </summary>
+        public event System.EventHandler SelChange;
+        public event System.EventHandler RowColChange;
+        public event System.EventHandler EnterCell;
+        public event System.EventHandler LeaveCell;
+        public event System.EventHandler Scroll;
+        public event _DvsFlexArrayEvents_CompareEventHandler Compare;
+        public event System.EventHandler ClickEvent;
+        public event System.EventHandler DblClick;
+        public event _DvsFlexArrayEvents_KeyDownEventHandler KeyDownEvent;
+        public event _DvsFlexArrayEvents_KeyPressEventHandler KeyPressEvent;
+        public event _DvsFlexArrayEvents_KeyUpEventHandler KeyUpEvent;
+        public event _DvsFlexArrayEvents_MouseDownEventHandler MouseDownEvent;
+        public event _DvsFlexArrayEvents_MouseMoveEventHandler MouseMoveEvent;
+        public event _DvsFlexArrayEvents_MouseUpEventHandler MouseUpEvent;
+        public event _DvsFlexArrayEvents_UserResizedEventHandler UserResized;
+        public event System.EventHandler Collapsed;
+        public event _DvsFlexArrayEvents_AfterEditEventHandler AfterEdit;
+        public event _DvsFlexArrayEvents_BeforeEditEventHandler BeforeEdit;
+        public event _DvsFlexArrayEvents_KeyPressEditEventHandler KeyPressEdit;
+        public event _DvsFlexArrayEvents_ValidateEventHandler Validate;
+        public event _DvsFlexArrayEvents_BeforeDataRefreshEventHandler BeforeDataRefresh;
+        public event System.EventHandler AfterDataRefresh;
+
+        internal void RaiseOnSelChange(object sender, System.EventArgs e)
+        {
+            this.SelChange?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnRowColChange(object sender, System.EventArgs e)
+        {
+            this.RowColChange?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnEnterCell(object sender, System.EventArgs e)
+        {
+            this.EnterCell?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnLeaveCell(object sender, System.EventArgs e)
+        {
+            this.LeaveCell?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnScroll(object sender, System.EventArgs e)
+        {
+            this.Scroll?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnCompare(object sender, _DvsFlexArrayEvents_CompareEvent e)
+        {
+            this.Compare?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnClickEvent(object sender, System.EventArgs e)
+        {
+            this.ClickEvent?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnDblClick(object sender, System.EventArgs e)
+        {
+            this.DblClick?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnKeyDownEvent(object sender, _DvsFlexArrayEvents_KeyDownEvent e)
+        {
+            this.KeyDownEvent?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnKeyPressEvent(object sender, _DvsFlexArrayEvents_KeyPressEvent e)
+        {
+            this.KeyPressEvent?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnKeyUpEvent(object sender, _DvsFlexArrayEvents_KeyUpEvent e)
+        {
+            this.KeyUpEvent?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnMouseDownEvent(object sender, _DvsFlexArrayEvents_MouseDownEvent e)
+        {
+            this.MouseDownEvent?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnMouseMoveEvent(object sender, _DvsFlexArrayEvents_MouseMoveEvent e)
+        {
+            this.MouseMoveEvent?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnMouseUpEvent(object sender, _DvsFlexArrayEvents_MouseUpEvent e)
+        {
+            this.MouseUpEvent?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnUserResized(object sender, _DvsFlexArrayEvents_UserResizedEvent e)
+        {
+            this.UserResized?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnCollapsed(object sender, System.EventArgs e)
+        {
+            this.Collapsed?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnAfterEdit(object sender, _DvsFlexArrayEvents_AfterEditEvent e)
+        {
+            this.AfterEdit?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnBeforeEdit(object sender, _DvsFlexArrayEvents_BeforeEditEvent e)
+        {
+            this.BeforeEdit?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnKeyPressEdit(object sender, _DvsFlexArrayEvents_KeyPressEditEvent e)
+        {
+            this.KeyPressEdit?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnValidate(object sender, _DvsFlexArrayEvents_ValidateEvent e)
+        {
+            this.Validate?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnBeforeDataRefresh(object sender, _DvsFlexArrayEvents_BeforeDataRefreshEvent e)
+        {
+            this.BeforeDataRefresh?.Invoke(sender, e);
+        }
+
+        internal void RaiseOnAfterDataRefresh(object sender, System.EventArgs e)
+        {
+            this.AfterDataRefresh?.Invoke(sender, e);
+        }
+
+        protected override void CreateSink() 
+        {
+            try
+            {
+                this.eventMulticaster = new AxvsFlexArrayEventMulticaster(this);
+                this.cookie = new System.Windows.Forms.AxHost.ConnectionPointCookie(this.ocx, this.eventMulticaster, typeof(vsFlexLib._DvsFlexArrayEvents));
+            }
+            catch (System.Exception )
+            {
+            }
+        }
+        
+        protected override void DetachSink() 
+        {
+            try
+            {
+                this.cookie.Disconnect();
+            }
+            catch (System.Exception )
+            {
+            }
+        }
+        
+        protected override void AttachInterfaces() 
+        {
+            try
+            {
+                this.ocx = ((vsFlexLib._DvsFlexArray)(this.GetOcx()));
+            }
+            catch (System.Exception )
+            {
+            }
+        }
+    }
     [ClassInterfaceAttribute(ClassInterfaceType.None)] 
     public  class AxvsFlexArrayEventMulticaster : vsFlexLib._DvsFlexArrayEvents
     {
