@@ -70,6 +70,14 @@ Public Class WinUsbDevice
             Return {command & " : unknown command"}
         End If
         Dim port As Integer = CInt(Val("&H" & Left(data, 2)))
+        Try
+            Return Apply(name, data, port)
+        Catch ex As Exception When TypeOf ex Is OverflowException OrElse TypeOf ex Is IndexOutOfRangeException
+            Return {command & " : bad port or bit"}
+        End Try
+    End Function
+
+    Private Function Apply(ByVal name As String, ByVal data As String, ByVal port As Integer) As String()
         Select Case name
             Case "ET", "EC"
                 Array.Clear(Outputs, 0, Outputs.Length)
