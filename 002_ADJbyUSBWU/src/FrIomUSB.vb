@@ -296,7 +296,7 @@ Friend Class FrIomUSB
                 If DecHsGraph10.DTiom(Iiom, Jiom) <> DTiomS(Iiom, Jiom, 0) Then ' Check Modif
                     Nowstr = GetZeroDsp(Iiom, Jiom, Kiom)
                     Mid(Nowstr, Kiom * 16 + 1, 16) = GetIOstr(Iiom, Jiom, 0)
-                    Call PutZeroDsp(Iiom, Jiom)
+                    Call PutZeroDsp(Iiom, Jiom, Nowstr)
                 End If
                 Iiom = Iiom + 1
                 If Iiom = 8 And Jiom = 0 Then Iiom = 0 : Jiom = 1
@@ -395,9 +395,9 @@ Friend Class FrIomUSB
 		End Select
 		GetZeroDsp = RtnZDF
     End Function
-    Public Sub PutZeroDsp(ByRef i As Short, ByRef j As Short)
+    Public Sub PutZeroDsp(ByRef i As Short, ByRef j As Short, ByVal ZeroDsp As String)
         Dim RtnZDs As String
-        RtnZDs = ""
+        RtnZDs = ZeroDsp
         Select Case j
             Case 0
                 Select Case i

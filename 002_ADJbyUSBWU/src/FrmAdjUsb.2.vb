@@ -108,10 +108,10 @@ Partial Friend Class FrmAdjUsb
 
         m = Trim(m)
         Select Case m
-            ' This is a string range, so it matches by character order, not by number. Val with
-            ' the "&H" prefix turns "7" into 7.
+            ' This is a string range, so it matches by character order, not by number: "10" to
+            ' "12" fall in it as well, and Val turns them into 10 to 12.
             Case "1" To "9"
-                DecHsGraph10.Dtmf = Val("&H" & m)
+                DecHsGraph10.Dtmf = Val(m)
             ' The digit 0 uses code 10, "*" uses 11 and "#" uses 12.
             Case "0"
                 DecHsGraph10.Dtmf = 10

@@ -104,10 +104,11 @@ Friend Class FrmComm
             ScrollToBottomOfListBox()
         Catch ex As Exception
             Throw
+        Finally
+            ' Both the Send click and the Enter key disable the button before calling here; this
+            ' turns it back on, also when the send fails.
+            Me.cmdSendandReceiveViaBulkTransfers.Enabled = True
         End Try
-        ' Both the Send click and the Enter key disable the button before calling here; this turns
-        ' it back on.
-        Me.cmdSendandReceiveViaBulkTransfers.Enabled = True
     End Sub
     Private Sub cmdSendAndReceiveViaBulkTransfers_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSendandReceiveViaBulkTransfers.Click
 
@@ -122,8 +123,8 @@ Friend Class FrmComm
     Private Delegate Sub ReadFromDeviceDelegate(ByVal pipeID As Byte, ByVal bufferLength As UInteger, ByRef buffer() As Byte, ByRef lengthTransferred As UInteger, ByRef success As Boolean)
     Private Sub txtBulkDataToSend_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtBulkDataToSend.KeyPress
 
-        ' Enter sends only while the device is open.
-        If e.KeyChar = Chr(13) And OpenFlag = True Then                  'When Enter or Return key is now pressed in the Message data text box
+        ' Enter sends only while the device is open and no send is running (the button is off then).
+        If e.KeyChar = Chr(13) And OpenFlag = True And cmdSendandReceiveViaBulkTransfers.Enabled Then                  'When Enter or Return key is now pressed in the Message data text box
 
 
             Try

@@ -46,6 +46,7 @@ Public Declare Function ShowWindow Lib "user32" (ByVal hWnd As Integer, ByVal nC
 Public Declare Function OpenProcessToken Lib "advapi32" (ByVal ProcessHandle As Integer, ByVal DesiredAccess As Integer, ByRef TokenHandle As Integer) As Integer
 Public Declare Function LookupPrivilegeValue Lib "advapi32" Alias "LookupPrivilegeValueA" (ByVal lpSystemName As String, ByVal lpName As String, ByRef lpLuid As LUID) As Integer
 Public Declare Function GetCurrentProcess Lib "kernel32" () As Integer
+Public Declare Function CloseHandle Lib "kernel32" (ByVal hObject As Integer) As Integer
 Public Declare Function AdjustTokenPrivileges Lib "advapi32" (ByVal TokenHandle As Integer, ByVal DisableAllPrivileges As Integer, ByRef NewState As TOKEN_PRIVILEGES, ByVal BufferLength As Integer, ByRef PreviousState As TOKEN_PRIVILEGES, ByRef ReturnLength As Integer) As Integer
 Public Const SND_SYNC As Short = &H0
 ''' <summary>
@@ -589,7 +590,7 @@ Sub sShutdown(ByRef myFlags As Integer)
 			TmpStr = vbNullString
 			' A null system name looks the privilege up on the local machine.
 			ReturnCode = LookupPrivilegeValue(TmpStr, SE_SHUTDOWN_NAME, TheLuid)
-			If ReturnCode = 0 Then Exit Sub
+			If ReturnCode = 0 Then CloseHandle(hToken) : Exit Sub
 			
 			' TOKEN_PRIVILEGES here has room for exactly one LUID and attribute pair, so the count
 			' must stay 1.
@@ -599,6 +600,7 @@ Sub sShutdown(ByRef myFlags As Integer)
 			' The buffer length is the size of OldTp, which receives the previous state. The 0
 			' argument means "adjust", not "disable all".
 			ReturnCode = AdjustTokenPrivileges(hToken, 0, NewTp, Len(OldTp), OldTp, StepInt)
+			CloseHandle(hToken)
 			If ReturnCode = 0 Then Exit Sub
 		End If
 		
@@ -634,7 +636,7 @@ End Function
 ''' </summary>
 Sub WAIT(ByRef Dummy As Single)
 		Dim TimeCount As Double
-		TimeCount = GetTickCount + Dummy
+		TimeCount = CDbl(GetTickCount) + Dummy
 		
 		' GetTickCount is declared as a signed Integer, so it jumps from 2147483647 to -2147483648
 		' about 24.8 days after boot. A target past that jump is moved into the negative range.

@@ -283,7 +283,7 @@ Partial Friend Class FrmAdjUsb
 					btnAD(1).BackColor = BackUp
 					btnAD(2).BackColor = Front
 				Else
-					dbfl = 0
+					dbfl = 1
 					DecHsGraph10.ADEV = 0
 					Call BitOff((&H20), (&H5))
 					btnAD(2).BackColor = BackUp
@@ -575,6 +575,7 @@ Partial Friend Class FrmAdjUsb
 		
 		Call PortInit(0)
 		
+		cmbDTMF.Items.Clear()
 		For n = 1 To 12
 			cmbDTMF.Items.Add((DtmfNtoS(n)))
 		Next n
@@ -589,6 +590,7 @@ Partial Friend Class FrmAdjUsb
 		FreqDat(5) = "1200"
 		FreqDat(6) = "2000"
 		FreqDat(7) = "3000"
+		cmbFreq1.Items.Clear()
 		For n = 0 To 7
 			cmbFreq1.Items.Add((FreqDat(n)))
 		Next n
@@ -604,6 +606,7 @@ Partial Friend Class FrmAdjUsb
 		FreqDat(5) = "600"
 		FreqDat(6) = "1000"
 		FreqDat(7) = "2000"
+		cmbFreq2.Items.Clear()
 		For n = 0 To 7
 			cmbFreq2.Items.Add((FreqDat(n)))
 		Next n
@@ -620,11 +623,13 @@ Partial Friend Class FrmAdjUsb
 		FreqDat(6) = "-50"
 		FreqDat(7) = "-60"
 		FreqDat(8) = "-∞"
+		cmbVolume1.Items.Clear()
 		For n = 0 To 8
 			cmbVolume1.Items.Add((FreqDat(n)))
 		Next n
 		cmbVolume1.SelectedIndex = 4
 		DecHsGraph10.dBm1 = StrToDB(FreqDat(cmbVolume1.SelectedIndex))
+		cmbVolume2.Items.Clear()
 		For n = 0 To 8
 			cmbVolume2.Items.Add((FreqDat(n)))
 		Next n
@@ -641,6 +646,7 @@ Partial Friend Class FrmAdjUsb
 		FreqDat(4) = "F"
 		FreqDat(5) = "G"
 		FreqDat(6) = "H"
+		cmbDAchannel.Items.Clear()
 		For n = 0 To 6
 			cmbDAchannel.Items.Add((FreqDat(n)))
 		Next n
@@ -658,6 +664,8 @@ Partial Friend Class FrmAdjUsb
 		
 		
 		'A/D CH SL RG
+		cmbADSL.Items.Clear()
+		cmbADCH.Items.Clear()
 		For n = 0 To 7
 			cmbADSL.Items.Add((CStr(Hex(n))))
 			cmbADCH.Items.Add((CStr(Hex(n))))
@@ -668,6 +676,7 @@ Partial Friend Class FrmAdjUsb
 		cmbADCH.SelectedIndex = 7
 		DecHsGraph10.ADCH = CShort(Val(cmbADCH.Text))
 		
+		cmbADRG.Items.Clear()
 		For n = 0 To 3
 			cmbADRG.Items.Add((CStr(Hex(n))))
 		Next n

@@ -411,7 +411,7 @@ Err_FrIomUSB_Load:
                 If DecHsGraph10.DTiom(Iiom, Jiom) <> DTiomS(Iiom, Jiom, 0) Then
                     Diom = GetZeroDsp(Iiom, Jiom, Kiom)
                     Mid(Diom, Kiom * 16 + 1, 16) = GetIOstr(Iiom, Jiom, 0)
-                    PutZeroDsp(Iiom, Jiom)
+                    PutZeroDsp(Iiom, Jiom, Diom)
                 End If
                 Iiom = Iiom + 1
                 If Iiom = 8 And Jiom = 0 Then
@@ -539,9 +539,9 @@ Err_FrIomUSB_Load:
         End Select
         Return GetZeroDspRet
     End Function
-    Public Sub PutZeroDsp(ByRef i As Short, ByRef j As Short)
+    Public Sub PutZeroDsp(ByRef i As Short, ByRef j As Short, ByVal ZeroDsp As String)
         Dim Diom As String
-        Diom = ""
+        Diom = ZeroDsp
         Select Case j
             Case 0
                 Select Case i

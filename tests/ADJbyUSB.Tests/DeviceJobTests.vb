@@ -11,7 +11,7 @@ Public Class DeviceJobTests
         File.Delete("CurMode.dat")
         Dim sent As String() = Board.Sent(Sub() form.cmdOpen.PerformClick())
         Assert.Equal("ET", sent(0))
-        Assert.Equal({"AF103E8", "AF20014", "AL5700", "AB0C0", "AB132", "EO200F", "ASA3", "BLC2", "AI8080", "BR0000"},
+        Assert.Equal({"ASA3", "AF103E8", "AF20014", "AL5700", "AB0C0", "AB132", "EO200F", "BLC2", "AI8080", "BR0000"},
                      sent.Intersect({"AF103E8", "AF20014", "AL5700", "AB0C0", "AB132", "EO200F", "ASA3", "BLC2", "AI8080", "BR0000"}))
         Assert.True(OpenFlag)
         Assert.False(form.cmdOpen.Enabled)
@@ -35,6 +35,7 @@ Public Class DeviceJobTests
     Public Sub DtmfCodeIsSentFromTheListOrTypedButNotWhenItIs13OrMore()
         Dim form As FrmAdjUsb = OpenMain()
         Assert.Equal({"ASAC"}, Type(form.cmbDTMF, " # "))
+        Assert.Equal({"ASAB"}, Type(form.cmbDTMF, "11"))
         Assert.Empty(Type(form.cmbDTMF, "20"))
         Assert.Equal({"ASAA"}, Board.Sent(Sub() form.cmbDTMF.SelectedIndex = 9))
     End Sub
@@ -102,6 +103,11 @@ Public Class DeviceJobTests
         form.btnAD1.PerformClick()
         PumpUntil(Function() form.lblAdValue.Text = "1.92")
         Assert.Equal(" V ", form.lblAdUnit.Text)
+        form.btnAD2.PerformClick()
+        form.btnAD2.PerformClick()
+        PumpUntil(Function() form.lblAdUnit.Text = "dBm")
+        Assert.Equal("19.2", form.lblAdValue.Text)
+        form.btnAD2.PerformClick()
         form.cmbADRG.SelectedIndex = 3
         PumpUntil(Function() form.lblAdUnit.Text = " mV")
         Assert.Equal("19.2", form.lblAdValue.Text)
@@ -143,7 +149,8 @@ Public Class DeviceJobTests
         Assert.Equal("EO:0F" & vbCr, comm.lstResults.Items(comm.lstResults.Items.Count - 1))
         Dim before As Integer = comm.lstResults.Items.Count
         comm.txtBulkDataToSend.Text = "?"
-        comm.cmdSendandReceiveViaBulkTransfers.PerformClick()
+        comm.BeginInvoke(Sub() Raise(comm.txtBulkDataToSend, "OnKeyPress", New KeyPressEventArgs(ChrW(13))))
+        Assert.Equal({"?"}, Board.Sent(Sub() comm.cmdSendandReceiveViaBulkTransfers.PerformClick()))
         Dim lines As Object() = comm.lstResults.Items.Cast(Of Object)().Skip(before).ToArray()
         Assert.Contains("GB" & vbCr, lines)
         Assert.Equal(vbCr, lines.Last())
