@@ -1,5 +1,5 @@
 /* Stand-in for Windows' kernel32, which Mono cannot load here: only GetTickCount and Sleep, the
-   two calls Module10.vb and mduDevice.vb declare, both in milliseconds. */
+   two calls DecHsGraph10.vb and mduDevice.vb declare, both in milliseconds. */
 #include <time.h>
 
 int GetTickCount(void)
