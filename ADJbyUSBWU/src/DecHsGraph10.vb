@@ -24,7 +24,7 @@ Public Declare Function CreateSolidBrush Lib "gdi32" (ByVal clrref As Integer) A
 Public Declare Function SelectObject Lib "gdi32" (ByVal hdc As Integer, ByVal hgdiobj As Integer) As Integer
 Public Declare Function MessageBeep Lib "User32.dll" (ByVal wType As Integer) As Integer
 Public Declare Function sndPlaySound Lib "winmm.dll" Alias "sndPlaySoundA" (ByVal lpszSoundName As String, ByVal uFlags As Integer) As Integer
-Public Declare Sub PublicMemoryStatus Lib "kernel32" (ByRef lpBuffer As MEMORYSTATUS)
+Public Declare Sub GlobalMemoryStatus Lib "kernel32" (ByRef lpBuffer As MEMORYSTATUS)
 Public Declare Sub GetSystemInfo Lib "kernel32" (ByRef lpSystemInfo As SYSTEM_INFO)
 Public Declare Function GetKeyboardType Lib "user32" (ByVal nTypeFlag As Integer) As Integer
 Public Declare Function LoadLibrary Lib "kernel32" Alias "LoadLibrary" (ByVal lpLibFileName As String) As Integer
