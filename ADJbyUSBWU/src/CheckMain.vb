@@ -45,13 +45,13 @@ Module CheckMain
         ' Smod False silences all sounds. An n outside 0-6 leaves Fn empty.
         If Not Smod Then Exit Sub
         Select Case n
-            Case 0 : Fn = "OKsound"
-            Case 1 : Fn = "NGsound"
-            Case 2 : Fn = "ATNsound"
-            Case 3 : Fn = "ATNsound2"
-            Case 4 : Fn = "BeepSnd"
-            Case 5 : Fn = "ClickSnd"
-            Case 6 : Fn = "ClickSnd2"
+            Case OKsound : Fn = "OKsound"
+            Case NGsound : Fn = "NGsound"
+            Case ATNsound : Fn = "ATNsound"
+            Case ATNsound2 : Fn = "ATNsound2"
+            Case BeepSnd : Fn = "BeepSnd"
+            Case ClickSnd : Fn = "ClickSnd"
+            Case ClickSnd2 : Fn = "ClickSnd2"
         End Select
         With FrmAdjUsb
             If n < 6 Then 'Waveリソース以外
@@ -93,7 +93,7 @@ Module CheckMain
         Application.DoEvents()
         ' A set shutdown bit D6 ends the check at once. The first test has a 0 operand, so it
         ' never fires.
-        If (PortIinp(ResetPort) And 1) = 0 And (PortIinp(ShutDwPort) And 128) = 0 Then
+        If (PortIinp(ResetPort) And ResetBitD) = 0 And (PortIinp(ShutDwPort) And 128) = 0 Then
             ShutDat = (PortIinp(ShutDwPort) And ShutDwBitD)
             If 0 And (ShutDat = 0) Then Exit Sub                        '+
             If 1 And (ShutDat <> 0) Then Exit Sub                        '+
@@ -105,7 +105,7 @@ Module CheckMain
         ' pass and the reset path on the 12th. This loop ends only on Brk, shutdown bit set or
         ' NonShutf.
         Do
-            If (PortIinp(ResetPort) And 1) = 0 And (PortIinp(ShutDwPort) And 128) = 0 Then
+            If (PortIinp(ResetPort) And ResetBitD) = 0 And (PortIinp(ShutDwPort) And 128) = 0 Then
                 ShutDat = (PortIinp(ShutDwPort) And ShutDwBitD)
                 If 0 And (ShutDat = 0) Then Exit Do                        '+
                 If 1 And (ShutDat <> 0) Then Exit Do                       '+
@@ -114,7 +114,7 @@ Module CheckMain
                     Brk = 1
                     Brks = "M"
                     ShutDownf = 1
-                    PlaySound(5)
+                    PlaySound(ClickSnd)
                 Else
                     SHC = SHC + 1
                 End If
@@ -122,7 +122,7 @@ Module CheckMain
                 If Scn > 10 Then
                     Brk = 1
                     Brks = "M"
-                    PlaySound(5)
+                    PlaySound(ClickSnd)
                 Else
                     Scn = Scn + 1
                 End If

@@ -11,7 +11,7 @@ Partial Friend Class FrmAdjUsb
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		
-		If KeyCode = 13 Then
+		If KeyCode = System.Windows.Forms.Keys.Enter Then
 			DecHsGraph10.dBm2 = StrToDB(cmbVolume2.Text)
 			Call CheckMain.Cnt_Vol(DecHsGraph10.dBm1, DecHsGraph10.dBm2)
 		End If
@@ -149,7 +149,7 @@ Partial Friend Class FrmAdjUsb
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		
-		If KeyCode = 13 Then
+		If KeyCode = System.Windows.Forms.Keys.Enter Then
 			DecHsGraph10.DaDat = CShort(spnDAvolt.Value)
 			DecHsGraph10.DaAdr = Asc(cmbDAchannel.Text) - 65
 			Call CheckMain.Cnt_DA(DecHsGraph10.DaAdr, DecHsGraph10.DaDat)
@@ -175,7 +175,7 @@ Partial Friend Class FrmAdjUsb
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		
-		If KeyCode = 13 Then
+		If KeyCode = System.Windows.Forms.Keys.Enter Then
 			' These entries are clamped to 0..7 only when Enter is pressed. The list itself holds
 			' only 0..7.
 			If Val(cmbADSL.Text) > 7 Then cmbADSL.Text = "7"
@@ -195,7 +195,7 @@ Partial Friend Class FrmAdjUsb
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		
-		If KeyCode = 13 Then
+		If KeyCode = System.Windows.Forms.Keys.Enter Then
 			If Val(cmbADCH.Text) > 7 Then cmbADCH.Text = "7"
 			If Val(cmbADCH.Text) < 0 Then cmbADCH.Text = "0"
 			DecHsGraph10.ADCH = CShort(Val(cmbADCH.Text))
@@ -213,7 +213,7 @@ Partial Friend Class FrmAdjUsb
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		
-		If KeyCode = 13 Then
+		If KeyCode = System.Windows.Forms.Keys.Enter Then
 			' The range is clamped to 0..3, the four cases Timer1_Tick can display.
 			If Val(cmbADRG.Text) > 3 Then cmbADRG.Text = "3"
 			If Val(cmbADRG.Text) < 0 Then cmbADRG.Text = "0"
@@ -393,7 +393,7 @@ Partial Friend Class FrmAdjUsb
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
 		
-		If KeyCode = 13 Then
+		If KeyCode = System.Windows.Forms.Keys.Enter Then
 			' The text is read as hexadecimal. Example: "1F" gives 31. Empty or non-hex text gives
 			' 0 from Val.
 			DecHsGraph10.Rydt = CShort(Val("&H" & txtRlay.Text))
@@ -667,8 +667,8 @@ Partial Friend Class FrmAdjUsb
 		cmbADSL.Items.Clear()
 		cmbADCH.Items.Clear()
 		For n = 0 To 7
-			cmbADSL.Items.Add((CStr(Hex(n))))
-			cmbADCH.Items.Add((CStr(Hex(n))))
+			cmbADSL.Items.Add((Hex(n)))
+			cmbADCH.Items.Add((Hex(n)))
 		Next n
 		cmbADSL.SelectedIndex = 0
 		DecHsGraph10.ADSL = CShort(Val(cmbADSL.Text))
@@ -678,7 +678,7 @@ Partial Friend Class FrmAdjUsb
 		
 		cmbADRG.Items.Clear()
 		For n = 0 To 3
-			cmbADRG.Items.Add((CStr(Hex(n))))
+			cmbADRG.Items.Add((Hex(n)))
 		Next n
 		cmbADRG.SelectedIndex = 1
 		DecHsGraph10.ADRG = CShort(Val(cmbADRG.Text))
@@ -723,7 +723,7 @@ Partial Friend Class FrmAdjUsb
         Dim n, x, y As Integer
 		
 		On Error GoTo when_err
-		n = CShort(GetAttr("CurMode.dat"))
+		n = GetAttr("CurMode.dat")
 		n = FreeFile()
 		FileOpen(n, "CurMode.dat", OpenMode.Input)
 		Input(n, y)
