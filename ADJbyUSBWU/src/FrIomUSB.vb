@@ -395,9 +395,7 @@ Friend Class FrIomUSB
 		End Select
 		GetZeroDsp = RtnZDF
     End Function
-    Public Sub PutZeroDsp(ByRef i As Short, ByRef j As Short, ByVal ZeroDsp As String)
-        Dim RtnZDs As String
-        RtnZDs = ZeroDsp
+    Public Sub PutZeroDsp(ByRef i As Short, ByRef j As Short, ByVal RtnZDs As String)
         Select Case j
             Case 0
                 Select Case i

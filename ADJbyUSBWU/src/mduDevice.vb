@@ -53,7 +53,6 @@ Module mduDevice
     '
     Public Function FindMyDevice() As Boolean
 
-        Dim functionReturnValue As Boolean
         Dim deviceFound As Boolean ' True if myDeviceManagement.FindDeviceFromGuid finds a device
         Dim deviceHandleObtained As Boolean ' True if GetDeviceHandle obtains a device handle
 
@@ -117,10 +116,9 @@ Module mduDevice
                     MessageBox.Show("Device not found.")
                 End If ' if (OpenFlag)
             End If
-            functionReturnValue = OpenFlag
             '
             '
-            Return functionReturnValue
+            Return OpenFlag
             '
             '
         Catch ex As Exception
@@ -136,8 +134,6 @@ Module mduDevice
     '
     Public Function Check_OS_XpOrLater() As Boolean
 
-        Dim functionReturnValue As Boolean
-
         Dim myIsWindowsXpOrLater As Boolean
         '
         '
@@ -151,10 +147,9 @@ Module mduDevice
                         "The WinUsb driver requires Windows XP or later.")
             End If
 
-            functionReturnValue = myIsWindowsXpOrLater
             '
             '        
-            Return functionReturnValue
+            Return myIsWindowsXpOrLater
             '
             '
         Catch ex As Exception
@@ -169,8 +164,6 @@ Module mduDevice
     End Function
     '
     Public Function SendDataViaTransfer(ByVal senddata As String) As Boolean
-
-        Dim functionReturnValue As Boolean
 
         Dim dataAreaBytes As Byte() ' Array of bytes to write to the device.
         '
@@ -187,10 +180,9 @@ Module mduDevice
 
         numBytes = Convert.ToUInt32(dataAreaBytes.Length)
         '
-        functionReturnValue = myWinUsbDevice.SendViaBulkTransfer(dataAreaBytes, numBytes)
         '
         '
-        Return functionReturnValue
+        Return myWinUsbDevice.SendViaBulkTransfer(dataAreaBytes, numBytes)
         '
         '
     End Function

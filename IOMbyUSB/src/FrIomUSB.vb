@@ -429,8 +429,6 @@ Err_FrIomUSB_Load:
 	' Data 1bit Dsp
 	'      j   : 0--7   8Bit--Disp-line
 	Public Function GetIOstr(ByVal i As Short, ByVal j As Short, ByVal k As Short) As String
-		Dim GetIOstrRet As String
-
 		' Bit 0 is leftmost; a value of 5 gives "1 0 1 0 0 0 0 0 ".
 		For Giom = 0 To 7
 			If (DecHsGraph10.DTiom(i, j) And 2 ^ Giom) Then
@@ -441,8 +439,7 @@ Err_FrIomUSB_Load:
 		Next Giom
 		' Saves the shown value so the timer skips this port until it changes.
 		DTiomS(i, j, k) = DecHsGraph10.DTiom(i, j)
-		GetIOstrRet = Diom
-		Return GetIOstrRet
+		Return Diom
 	End Function
 	'--------------------------
 	' Note : Port Title Disp
@@ -515,7 +512,7 @@ Err_FrIomUSB_Load:
                 Select Case i
                     Case 0, 1, 2
                         GetZeroDspRet = Label1(0).Text
-                        k = CShort(i)
+                        k = i
                     Case 3, 4, 5
                         GetZeroDspRet = Label1(1).Text
                         k = CShort(i - 3)
@@ -539,9 +536,7 @@ Err_FrIomUSB_Load:
         End Select
         Return GetZeroDspRet
     End Function
-    Public Sub PutZeroDsp(ByRef i As Short, ByRef j As Short, ByVal ZeroDsp As String)
-        Dim Diom As String
-        Diom = ZeroDsp
+    Public Sub PutZeroDsp(ByRef i As Short, ByRef j As Short, ByVal Diom As String)
         Select Case j
             Case 0
                 Select Case i
