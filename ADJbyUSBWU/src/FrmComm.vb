@@ -8,7 +8,7 @@ Friend Class FrmComm
     '   通信モニター基本画面
     '
     '********************************************************************************************
-    Private Sub frmMain_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmComm_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
         ' TermFlg stays -1 while this window is open and is set to 0 when it closes.
         TermFlg = -1
@@ -24,7 +24,7 @@ Friend Class FrmComm
         Me.Left = FrmAdjUsb.Left + FrmAdjUsb.Width + 10
     End Sub
 
-    Private Sub frmMain_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
+    Private Sub FrmComm_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
 
         'アダプター・メイン メニューを使用可能とする
         With FrmAdjUsb

@@ -3,7 +3,7 @@ using AxvsFlexLib;
 using Xunit;
 
 /// <summary>
-/// Job 17: the grid control raises its events through the multicaster, as the tests do here.
+/// The grid control raises its events through the multicaster, as the tests do here.
 /// </summary>
 public class AxvsFlexArrayEventTests
 {

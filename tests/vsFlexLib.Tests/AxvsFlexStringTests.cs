@@ -5,7 +5,7 @@ using AxvsFlexLib;
 using Xunit;
 
 /// <summary>
-/// Job 18: before the string control exists, each member names itself and the kind of call
+/// Before the string control exists, each member names itself and the kind of call
 /// (Mono writes the exception as "kind:member", and a method call as "Invoke").
 /// </summary>
 public class AxvsFlexStringTests
