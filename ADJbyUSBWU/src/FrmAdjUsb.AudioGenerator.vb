@@ -2,7 +2,6 @@ Option Strict Off
 Option Explicit On
 Partial Friend Class FrmAdjUsb
     Inherits System.Windows.Forms.Form
-#Region "Original Code"
 
     Private Sub FrmMain_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' Xp、Win7対応
@@ -323,7 +322,5 @@ Partial Friend Class FrmAdjUsb
         CheckMain.Cnt_Vol(DecHsGraph10.dBm1, DecHsGraph10.dBm2)
 
     End Sub
-
-#End Region
 
 End Class
